@@ -1,0 +1,66 @@
+Partial Public Class frmPreferences
+    Inherits System.Windows.Forms.Form
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Private Sub btnFontColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFontColor.Click
+        Dim objColor As New ColorDialog
+        ' On Cancel the button colour stays unchanged.
+        If objColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnFontColor.BackColor = objColor.Color
+        End If
+    End Sub
+
+    Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
+        ' These match the designer defaults: Lime text (0, 255, 0) on a black background and
+        ' frame.
+        Me.btnFontColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(255, Byte), CType(0, Byte))
+        Me.btnBackgroundColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.btnFrameColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.chkScrollbar.Checked = False
+        Me.lblFontStatus.Text = "Lucida Console / 12"
+
+        ' The chosen font is stored on btnFontColor, not btnFont; the font picker reads it back
+        ' from there.
+        Dim objFont As New System.Drawing.Font("Lucida Console", CType(12, Single))
+        Me.btnFontColor.Font = objFont
+
+    End Sub
+
+    Private Sub btnBackgroundColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackgroundColor.Click
+        Dim objColor As New ColorDialog
+        If objColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnBackgroundColor.BackColor = objColor.Color
+        End If
+    End Sub
+
+    Private Sub btnFrameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFrameColor.Click
+        Dim objColor As New ColorDialog
+        If objColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnFrameColor.BackColor = objColor.Color
+        End If
+    End Sub
+
+    Private Sub btnFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFont.Click
+
+        Dim objFont As New System.Windows.Forms.FontDialog
+
+        ' Open the picker on the current font instead of the system default.
+        objFont.Font = btnFontColor.Font
+
+        If objFont.ShowDialog = DialogResult.OK = True Then
+
+            ' Same "name / size" form as the reset text, e.g. "Lucida Console / 12".
+            Me.lblFontStatus.Text = objFont.Font.Name.ToString & " / " & objFont.Font.Size.ToString
+            Me.btnFontColor.Font = objFont.Font
+        End If
+
+    End Sub
+
+End Class
