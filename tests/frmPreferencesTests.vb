@@ -35,15 +35,20 @@ Public Class frmPreferencesTests
         Assert.Equal(20, editor.RichTextBox.Font.Size)
     End Sub
 
+    ' What Preferences sets on the editor, as one string to compare.
+    Private Function Look() As String
+        Return String.Join("|", editor.RichTextBox.ForeColor, editor.RichTextBox.BackColor, editor.BackColor, editor.RichTextBox.ScrollBars, editor.RichTextBox.Font)
+    End Function
+
     <Fact>
     Public Sub CancelChangesNothing()
         editor.Show()
-        Dim before As String = String.Join("|", editor.RichTextBox.ForeColor, editor.RichTextBox.BackColor, editor.BackColor, editor.RichTextBox.ScrollBars, editor.RichTextBox.Font)
+        Dim before As String = Look()
         Prefer(Sub(d)
                    ChooseOthers(d)
                    d.btnCancel.PerformClick()
                End Sub)
-        Assert.Equal(before, String.Join("|", editor.RichTextBox.ForeColor, editor.RichTextBox.BackColor, editor.BackColor, editor.RichTextBox.ScrollBars, editor.RichTextBox.Font))
+        Assert.Equal(before, Look())
     End Sub
 
     <Fact>
