@@ -23,6 +23,12 @@ Public Class frmMainTests
             Assert.Equal(RichTextBoxScrollBars.Vertical, started.RichTextBox.ScrollBars)
             Assert.Equal(15, started.RichTextBox.Font.Size)
         End Using
+
+        ' Started on a file that is missing, the editor reports it and stays up.
+        Using missing As Process = Process.Start("mono", """" & GetType(frmMain).Assembly.Location & """ """ & NewFile(Nothing) & """")
+            Assert.False(missing.WaitForExit(10000))
+            missing.Kill()
+        End Using
     End Sub
 
     <Fact>
@@ -37,6 +43,13 @@ Public Class frmMainTests
         Dim dialog As Form = Answer(AddressOf editor.mnuSavefile.PerformClick, Sub(d) d.Close())
         Assert.Null(dialog)
         Assert.Equal("second", File.ReadAllText(path).TrimEnd())
+
+        ' Saving while another program holds the file reports it and keeps the text.
+        Using held As New FileStream(path, FileMode.Open, FileAccess.Read, FileShare.Read)
+            editor.RichTextBox.Text = "third"
+            Assert.NotNull(Answer(AddressOf editor.mnuSavefile.PerformClick, Sub(d) d.Close()))
+        End Using
+        Assert.Equal("third", editor.RichTextBox.Text)
     End Sub
 
     <Fact>
