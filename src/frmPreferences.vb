@@ -10,10 +10,10 @@ Partial Public Class frmPreferences
     End Sub
 
     Private Sub btnFontColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFontColor.Click
-        Dim objColor As New ColorDialog
+        Dim dlgColor As New ColorDialog
         ' On Cancel the button colour stays unchanged.
-        If objColor.ShowDialog = DialogResult.OK = True Then
-            Me.btnFontColor.BackColor = objColor.Color
+        If dlgColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnFontColor.BackColor = dlgColor.Color
         End If
     End Sub
 
@@ -34,31 +34,31 @@ Partial Public Class frmPreferences
     End Sub
 
     Private Sub btnBackgroundColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackgroundColor.Click
-        Dim objColor As New ColorDialog
-        If objColor.ShowDialog = DialogResult.OK = True Then
-            Me.btnBackgroundColor.BackColor = objColor.Color
+        Dim dlgColor As New ColorDialog
+        If dlgColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnBackgroundColor.BackColor = dlgColor.Color
         End If
     End Sub
 
     Private Sub btnFrameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFrameColor.Click
-        Dim objColor As New ColorDialog
-        If objColor.ShowDialog = DialogResult.OK = True Then
-            Me.btnFrameColor.BackColor = objColor.Color
+        Dim dlgColor As New ColorDialog
+        If dlgColor.ShowDialog = DialogResult.OK = True Then
+            Me.btnFrameColor.BackColor = dlgColor.Color
         End If
     End Sub
 
     Private Sub btnFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFont.Click
 
-        Dim objFont As New System.Windows.Forms.FontDialog
+        Dim dlgFont As New System.Windows.Forms.FontDialog
 
         ' Open the picker on the current font instead of the system default.
-        objFont.Font = btnFontColor.Font
+        dlgFont.Font = btnFontColor.Font
 
-        If objFont.ShowDialog = DialogResult.OK = True Then
+        If dlgFont.ShowDialog = DialogResult.OK = True Then
 
             ' Same "name / size" form as the reset text, e.g. "Lucida Console / 12".
-            Me.lblFontStatus.Text = objFont.Font.Name.ToString & " / " & objFont.Font.Size.ToString
-            Me.btnFontColor.Font = objFont.Font
+            Me.lblFontStatus.Text = dlgFont.Font.Name.ToString & " / " & dlgFont.Font.Size.ToString
+            Me.btnFontColor.Font = dlgFont.Font
         End If
 
     End Sub
