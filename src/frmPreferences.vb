@@ -12,7 +12,7 @@ Partial Public Class frmPreferences
     Private Sub btnFontColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFontColor.Click
         Dim dlgColor As New ColorDialog
         ' On Cancel the button colour stays unchanged.
-        If dlgColor.ShowDialog = DialogResult.OK = True Then
+        If dlgColor.ShowDialog = DialogResult.OK Then
             Me.btnFontColor.BackColor = dlgColor.Color
         End If
     End Sub
@@ -28,21 +28,20 @@ Partial Public Class frmPreferences
 
         ' The chosen font is stored on btnFontColor, not btnFont; the font picker reads it back
         ' from there.
-        Dim objFont As New System.Drawing.Font("Lucida Console", CType(12, Single))
-        Me.btnFontColor.Font = objFont
+        Me.btnFontColor.Font = New Font("Lucida Console", 12)
 
     End Sub
 
     Private Sub btnBackgroundColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBackgroundColor.Click
         Dim dlgColor As New ColorDialog
-        If dlgColor.ShowDialog = DialogResult.OK = True Then
+        If dlgColor.ShowDialog = DialogResult.OK Then
             Me.btnBackgroundColor.BackColor = dlgColor.Color
         End If
     End Sub
 
     Private Sub btnFrameColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFrameColor.Click
         Dim dlgColor As New ColorDialog
-        If dlgColor.ShowDialog = DialogResult.OK = True Then
+        If dlgColor.ShowDialog = DialogResult.OK Then
             Me.btnFrameColor.BackColor = dlgColor.Color
         End If
     End Sub
@@ -54,10 +53,10 @@ Partial Public Class frmPreferences
         ' Open the picker on the current font instead of the system default.
         dlgFont.Font = btnFontColor.Font
 
-        If dlgFont.ShowDialog = DialogResult.OK = True Then
+        If dlgFont.ShowDialog = DialogResult.OK Then
 
             ' Same "name / size" form as the reset text, e.g. "Lucida Console / 12".
-            Me.lblFontStatus.Text = dlgFont.Font.Name.ToString & " / " & dlgFont.Font.Size.ToString
+            Me.lblFontStatus.Text = dlgFont.Font.Name & " / " & dlgFont.Font.Size.ToString
             Me.btnFontColor.Font = dlgFont.Font
         End If
 
