@@ -20,9 +20,9 @@ Partial Public Class frmPreferences
     Private Sub btnReset_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReset.Click
         ' These match the designer defaults: Lime text (0, 255, 0) on a black background and
         ' frame.
-        Me.btnFontColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(255, Byte), CType(0, Byte))
-        Me.btnBackgroundColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
-        Me.btnFrameColor.BackColor = System.Drawing.Color.FromArgb(CType(0, Byte), CType(0, Byte), CType(0, Byte))
+        Me.btnFontColor.BackColor = Color.Lime
+        Me.btnBackgroundColor.BackColor = Color.Black
+        Me.btnFrameColor.BackColor = Color.Black
         Me.chkScrollbar.Checked = False
         Me.lblFontStatus.Text = "Lucida Console / 12"
 
